@@ -15,6 +15,10 @@ Partial Public Class CargaStock
     Private conexhis As New OleDbConnection("Provider=Microsoft.JET.OLEDB.4.0;Data Source=\\Servidor\GPL.Net\Bases\Historial.mdb;Jet OLEDB:Database Password=<password>")
     Private conexopc As New OleDbConnection("Provider=Microsoft.JET.OLEDB.4.0;Data Source=\\Servidor\GPL.NET\Bases\Opcion.mdb;Jet OLEDB:Database Password=<password>")
 
+    Private Sub CargaStock_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Location = New Point((Principal.Width - Me.Width) / 2, 0)
+    End Sub
+
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -31,6 +35,20 @@ Partial Public Class CargaStock
             ' Runs in Finally so the base form is disposed even if releasing components throws.
             MyBase.Dispose(disposing)
         End Try
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.SuspendLayout()
+        '
+        'CargaStock
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(984, 749)
+        Me.Name = "CargaStock"
+        Me.Text = "CargaStock"
+        Me.ResumeLayout(False)
     End Sub
 
 End Class

@@ -5,6 +5,25 @@ Imports System.Math
 Partial Public Class Facturas
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Centres the form on Principal, then shows the stored dollar rates and highlights the chosen type.
+    ''' </summary>
+    Private Sub Facturas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Location = New Point((Principal.Width - Me.Width) / 2, 0)
+        Try
+            Dim leerDolar As New OleDb.OleDbDataAdapter("SELECT dolaroficial, dolarblue, dolarmayorista, tipodolar FROM dolar", conexopc)
+            Dim dolar As New DataTable
+            leerDolar.Fill(dolar)
+            txtOficial.Text = dolar.Rows(0)("dolaroficial")
+            txtBlue.Text = dolar.Rows(0)("dolarblue")
+            txtOtro.Text = dolar.Rows(0)("dolarmayorista")
+            txtTipoDolar.Text = dolar.Rows(0)("tipodolar")
+        Catch ex As Exception
+            MsgBox("NO FUE POSIBLE LEER LOS PRECIOS DE LOS DOLARES", MsgBoxStyle.Critical, "DOLAR")
+        End Try
+        PintoTipoDolar()
+    End Sub
+
     Function ActualizarDolares()
         Dim sqlupdateSQL As String
         Dim sqlupdateCMD As OleDb.OleDbCommand
@@ -31,7 +50,7 @@ Partial Public Class Facturas
 
     End Function
 
-    Private Sub BtnActuDolar_Click(sender As Object, e As EventArgs)
+    Private Sub BtnActuDolar_Click(sender As Object, e As EventArgs) Handles btnActuDolar.Click
         ActualizarDolares()
     End Sub
 

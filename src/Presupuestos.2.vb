@@ -3,6 +3,38 @@ Imports System.Data.OleDb
 Partial Public Class Presupuestos
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Centres the form on Principal, then shows the stored dollar rates and highlights the chosen type.
+    ''' </summary>
+    Private Sub Presupuestos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Location = New Point((Principal.Width - Me.Width) / 2, 0)
+        Try
+            Dim leerDolar As New OleDbDataAdapter("SELECT dolaroficial, dolarblue, dolarmayorista, tipodolar FROM dolar", conexopc)
+            Dim dolar As New DataTable
+            leerDolar.Fill(dolar)
+            txtOficial.Text = dolar.Rows(0)("dolaroficial")
+            txtBlue.Text = dolar.Rows(0)("dolarblue")
+            txtOtro.Text = dolar.Rows(0)("dolarmayorista")
+            txtTipoDolar.Text = dolar.Rows(0)("tipodolar")
+        Catch ex As Exception
+            MsgBox("NO FUE POSIBLE LEER LOS PRECIOS DE LOS DOLARES", MsgBoxStyle.Critical, "DOLAR")
+        End Try
+        PintoTipoDolar()
+    End Sub
+
+    ''' <summary>
+    ''' The button reads "u$s" while the prices are in pesos and " $ " while they are in dollars.
+    ''' </summary>
+    Private Sub BtnConvertDolar_Click(sender As Object, e As EventArgs) Handles btnConvertDolar.Click
+        If btnConvertDolar.Text = "u$s" Then
+            ConviertoADolar()
+            ConviertoADolar1()
+        Else
+            ConviertoAPeso()
+            ConviertoAPeso1()
+        End If
+    End Sub
+
     Public Function ConviertoAPeso()
         Dim valorDolar As Double
         ' If txtTipoDolar holds none of these three exact uppercase words, valorDolar stays 0.
@@ -101,7 +133,7 @@ Partial Public Class Presupuestos
             If conexopc IsNot Nothing Then conexopc.Close()
         End Try
     End Function
-    Private Sub BtnActuDolar_Click(sender As Object, e As EventArgs)
+    Private Sub BtnActuDolar_Click(sender As Object, e As EventArgs) Handles btnActuDolar.Click
         ActualizarDolares()
     End Sub
     Public Function PintoTipoDolar()

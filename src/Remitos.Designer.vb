@@ -4,6 +4,20 @@ Partial Class Remitos
 
     Private components As System.ComponentModel.IContainer
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.SuspendLayout()
+        '
+        'Remitos
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(984, 749)
+        Me.Name = "Remitos"
+        Me.Text = "Remitos"
+        Me.ResumeLayout(False)
+    End Sub
+
     Friend WithEvents txtFecha As System.Windows.Forms.TextBox
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Button1 As System.Windows.Forms.Button

@@ -18,6 +18,10 @@ Partial Public Class Remitos
 
     Dim conexcta As New OleDbConnection("Provider=Microsoft.JET.OLEDB.4.0;Data Source=\\Servidor\GPL.NET\Bases\CtasCtes.mdb;Jet OLEDB:Database Password=DB_PASSWORD")
 
+    Private Sub Remitos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Location = New Point((Principal.Width - Me.Width) / 2, 0)
+    End Sub
+
     Public Sub New()
         InitializeComponent()
     End Sub
