@@ -1,1 +1,1 @@
-CREATE TABLE Movimientos (Fecha DATETIME, Codigo TEXT, Descripcion TEXT, Cantidad REAL, Precio REAL);
+CREATE TABLE Movimientos (Fecha DATETIME, Codigo TEXT, Descripcion TEXT, Cantidad DOUBLE, Precio DOUBLE);

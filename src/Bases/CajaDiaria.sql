@@ -1,2 +1,2 @@
-CREATE TABLE CajaDiaria (Fecha DATETIME, Concepto TEXT, Entrada REAL, Salida REAL);
-CREATE TABLE ChequesEntrada (Numero TEXT, Banco TEXT, Cliente TEXT, Fecha DATETIME, Importe REAL);
+CREATE TABLE CajaDiaria (Fecha DATETIME, Concepto TEXT, Entrada DOUBLE, Salida DOUBLE);
+CREATE TABLE ChequesEntrada (Numero TEXT, Banco TEXT, Cliente TEXT, Fecha DATETIME, Importe DOUBLE);

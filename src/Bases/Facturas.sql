@@ -1,2 +1,2 @@
-CREATE TABLE Facturas (Numero INTEGER, Fecha DATETIME, Cliente TEXT, Neto REAL, Iva REAL, Total REAL);
-CREATE TABLE NotaCredito (Numero INTEGER, Fecha DATETIME, Cliente TEXT, Descripcion TEXT, Cantidad REAL, Precio REAL, Importe REAL);
+CREATE TABLE Facturas (Numero INTEGER, Fecha DATETIME, Cliente TEXT, Neto DOUBLE, Iva DOUBLE, Total DOUBLE);
+CREATE TABLE NotaCredito (Numero INTEGER, Fecha DATETIME, Cliente TEXT, Descripcion TEXT, Cantidad DOUBLE, Precio DOUBLE, Importe DOUBLE);

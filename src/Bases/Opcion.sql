@@ -1,2 +1,2 @@
-CREATE TABLE dolar (dolaroficial REAL, dolarblue REAL, dolarmayorista REAL, tipodolar TEXT);
+CREATE TABLE dolar (dolaroficial DOUBLE, dolarblue DOUBLE, dolarmayorista DOUBLE, tipodolar TEXT);
 INSERT INTO dolar (dolaroficial, dolarblue, dolarmayorista, tipodolar) VALUES (0, 0, 0, 'OFICIAL');

@@ -1,2 +1,2 @@
 CREATE TABLE Proveedores (Codigo INTEGER, Nombre TEXT, Direccion TEXT, Telefono TEXT, Cuit TEXT);
-CREATE TABLE Pagos (Fecha DATETIME, Proveedor TEXT, Concepto TEXT, Importe REAL);
+CREATE TABLE Pagos (Fecha DATETIME, Proveedor TEXT, Concepto TEXT, Importe DOUBLE);
