@@ -131,15 +131,14 @@ Namespace Global.Microsoft.Reporting.WinForms
         Public ReadOnly Property ServerReport As New ServerReport
         Public Property ZoomMode As ZoomMode
         Public Property ZoomPercent As Integer = 100
-        Public Property DisplayMode As DisplayMode
 
         Public Sub New()
             AutoScroll = True
             BackColor = SystemColors.ControlDark
         End Sub
 
+        ''' <summary>The stand-in has one display: the pages as they print.</summary>
         Public Sub SetDisplayMode(mode As DisplayMode)
-            DisplayMode = mode
         End Sub
 
         ''' <summary>As the real viewer does, an error is shown in the viewer, not thrown.</summary>

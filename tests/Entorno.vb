@@ -9,7 +9,7 @@ Imports Mono.Data.Sqlite
 ''' </summary>
 Public Module Entorno
 
-    ''' <summary>Points the program at a new, empty databases folder.</summary>
+    ''' <summary>Points the program at a new, empty databases folder; numbers are formatted in the invariant culture.</summary>
     Public Function BasesNuevas() As String
         Dim carpeta = Path.Combine(Path.GetTempPath(), "jalnonex-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(carpeta)
