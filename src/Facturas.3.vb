@@ -46,6 +46,8 @@ Partial Public Class Facturas
             MsgBox("LOS PRECIOS DE LOS DOLARES SE ACTUALIZARON", MsgBoxStyle.Information, "ACTUALIZAR")
         Catch ex As Exception
             MsgBox("NO FUE POSIBLE ACTULIZAR LOS PRECIOS DE LOS DOLARES", MsgBoxStyle.Critical, "ACTUALIZAR")
+        Finally
+            conexopc.Close()
         End Try
 
     End Function

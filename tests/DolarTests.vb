@@ -19,12 +19,20 @@ Public Class DolarTests
         Assert.Equal({"350", "1000", "900", "BLUE"}, {"txtOficial", "txtBlue", "txtOtro", "txtTipoDolar"}.Select(Function(c) Buscar(formulario, c).Text))
         Assert.Equal({Color.LightGoldenrodYellow, Color.Goldenrod, Color.LightGoldenrodYellow}, {"txtOficial", "txtBlue", "txtOtro"}.Select(Function(c) Buscar(formulario, c).BackColor))
 
+        Dim guardados = Function() {"dolaroficial", "dolarblue", "dolarmayorista"}.Select(Function(c) Consultar("Opcion", "SELECT " & c & " FROM dolar"))
         Buscar(formulario, "txtOficial").Text = "360"
+        Buscar(formulario, "txtBlue").Text = ""
         Buscar(formulario, "txtOtro").Text = "950"
+        Dim sinBlue = Responder(Sub() Pulsar(formulario, "btnActuDolar"), AddressOf LeerMensaje)
+
+        Assert.Equal("ACTUALIZAR: NO FUE POSIBLE ACTULIZAR LOS PRECIOS DE LOS DOLARES", sinBlue)
+        Assert.Equal({350.0, 1000.0, 900.0}, guardados())
+
+        Buscar(formulario, "txtBlue").Text = "1100"
         Dim mensaje = Responder(Sub() Pulsar(formulario, "btnActuDolar"), AddressOf LeerMensaje)
 
         Assert.Equal("ACTUALIZAR: LOS PRECIOS DE LOS DOLARES SE ACTUALIZARON", mensaje)
-        Assert.Equal({360.0, 1000.0, 950.0}, {"dolaroficial", "dolarblue", "dolarmayorista"}.Select(Function(c) Consultar("Opcion", "SELECT " & c & " FROM dolar")))
+        Assert.Equal({360.0, 1100.0, 950.0}, guardados())
     End Sub
 
     <Theory>
