@@ -38,10 +38,11 @@ Partial Public Class Presupuestos
     Public Function ConviertoAPeso()
         Dim valorDolar As Double
         ' If txtTipoDolar holds none of these three exact uppercase words, valorDolar stays 0.
-        ' Then pesos become 0.00, and the dollar direction divides by zero.
+        ' A rate of 0 leaves every price box as it is, in both directions.
         If txtTipoDolar.Text = "OFICIAL" Then valorDolar = txtOficial.Text
         If txtTipoDolar.Text = "BLUE" Then valorDolar = txtBlue.Text
         If txtTipoDolar.Text = "OTRO" Then valorDolar = txtOtro.Text
+        If valorDolar = 0 Then Exit Function
         ' The box text is converted with the current culture. An empty or non-numeric box throws
         ' here, before any box is rewritten.
         Dim preciodolar As Double = TextBox4.Text
@@ -58,6 +59,7 @@ Partial Public Class Presupuestos
         If txtTipoDolar.Text = "OFICIAL" Then valorDolar = txtOficial.Text
         If txtTipoDolar.Text = "BLUE" Then valorDolar = txtBlue.Text
         If txtTipoDolar.Text = "OTRO" Then valorDolar = txtOtro.Text
+        If valorDolar = 0 Then Exit Function
         Dim preciodolar As Double = txtNeto.Text
         Dim preciodolar2 As Double = txtCosto.Text
         Dim preciodolar3 As Double = txtLista1.Text
@@ -73,11 +75,10 @@ Partial Public Class Presupuestos
         If txtTipoDolar.Text = "OFICIAL" Then valorDolar = txtOficial.Text
         If txtTipoDolar.Text = "BLUE" Then valorDolar = txtBlue.Text
         If txtTipoDolar.Text = "OTRO" Then valorDolar = txtOtro.Text
+        If valorDolar = 0 Then Exit Function
 
         Dim preciodolar As Double = TextBox4.Text
         Dim preciodolar2 As Double = TextBox20.Text
-        ' Dividing by a rate of 0 throws no exception with Double; it gives Infinity or NaN, and
-        ' that result is written into the boxes.
         TextBox4.Text = Format(preciodolar / valorDolar, "#,##0.00")
         TextBox20.Text = Format(preciodolar2 / valorDolar, "#,##0.00")
         btnConvertDolar.Text = " $ "
@@ -87,6 +88,7 @@ Partial Public Class Presupuestos
         If txtTipoDolar.Text = "OFICIAL" Then valorDolar = txtOficial.Text
         If txtTipoDolar.Text = "BLUE" Then valorDolar = txtBlue.Text
         If txtTipoDolar.Text = "OTRO" Then valorDolar = txtOtro.Text
+        If valorDolar = 0 Then Exit Function
 
         Dim preciodolar As Double = txtNeto.Text
         Dim preciodolar2 As Double = txtCosto.Text

@@ -70,4 +70,20 @@ Public Class DolarTests
         Assert.Equal({vuelta, "0.00", vuelta, "0.00", "0.00", "0.00"}, precios.Select(Function(c) c.Text))
         Assert.Equal("u$s", boton.Text)
     End Sub
+
+    <Fact>
+    Public Sub SinUnTipoDeDolarConocidoLosPreciosQuedanComoEstan()
+        Ejecutar("Opcion", "UPDATE dolar SET tipodolar = 'blue';")
+        Dim presupuesto = DirectCast(AbrirDesdePrincipal("Presupuestos"), JalnoNex.Presupuestos)
+        Dim precios = {"TextBox4", "TextBox20", "txtNeto", "txtCosto", "txtLista1", "txtContado"}.Select(Function(c) Buscar(presupuesto, c)).ToList()
+        precios.ForEach(Sub(c) c.Text = "700")
+
+        Pulsar(presupuesto, "btnConvertDolar")
+        Assert.All(precios, Sub(c) Assert.Equal("700", c.Text))
+        Assert.Equal("u$s", Buscar(presupuesto, "btnConvertDolar").Text)
+
+        presupuesto.ConviertoAPeso()
+        presupuesto.ConviertoAPeso1()
+        Assert.All(precios, Sub(c) Assert.Equal("700", c.Text))
+    End Sub
 End Class
