@@ -58,9 +58,10 @@ Public Class formListaArticulosVendidos
             warnings)
 
             ' FileMode.Create overwrites a file of the same name.
-            Dim archivo As New System.IO.FileStream(guardar.FileName, System.IO.FileMode.Create)
-            archivo.Write(bytes, 0, bytes.Length)
-            archivo.Close()
+            Using archivo As New System.IO.FileStream(guardar.FileName, System.IO.FileMode.Create)
+                archivo.Write(bytes, 0, bytes.Length)
+                archivo.Close()
+            End Using
 
         End If
         'FIN codigo

@@ -36,9 +36,10 @@ Public Class formListaCajaDiaria
             ' Renders with default device settings; only the returned bytes are used.
             Dim Dato As Byte() = Me.ReportViewer1.LocalReport.Render("PDF", Nothing, Tipos, Codigo, Extencion, Secuencia, Advetencia)
             ' FileMode.Create overwrites an existing file.
-            Dim Secuencia1 As New FileStream(Guardar.FileName, FileMode.Create)
-            Secuencia1.Write(Dato, 0, Dato.Length)
-            Secuencia1.Close()
+            Using Secuencia1 As New FileStream(Guardar.FileName, FileMode.Create)
+                Secuencia1.Write(Dato, 0, Dato.Length)
+                Secuencia1.Close()
+            End Using
         End If
     End Sub
 

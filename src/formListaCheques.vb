@@ -35,9 +35,10 @@ Public Class formListaCheques
             Dim Advetencia() As Microsoft.Reporting.WinForms.Warning
             Dim Dato As Byte() = Me.ReportViewer1.LocalReport.Render("PDF", Nothing, Tipos, Codigo, Extencion, Secuencia, Advetencia)
             ' FileMode.Create overwrites a file already at the chosen path.
-            Dim Secuencia1 As New IO.FileStream(Guardar.FileName, IO.FileMode.Create)
-            Secuencia1.Write(Dato, 0, Dato.Length)
-            Secuencia1.Close()
+            Using Secuencia1 As New IO.FileStream(Guardar.FileName, IO.FileMode.Create)
+                Secuencia1.Write(Dato, 0, Dato.Length)
+                Secuencia1.Close()
+            End Using
         End If
     End Sub
 

@@ -48,9 +48,10 @@ Public Class formListaChequesPorCliente
                         "PDF", Nothing, mimeType, encoding, filenameExtension, streamids, warnings)
 
             ' FileMode.Create replaces any existing file of that name.
-            Dim stream As System.IO.FileStream = New System.IO.FileStream(save_file.FileName, System.IO.FileMode.Create)
-            stream.Write(bytes, 0, bytes.Length)
-            stream.Close()
+            Using stream As System.IO.FileStream = New System.IO.FileStream(save_file.FileName, System.IO.FileMode.Create)
+                stream.Write(bytes, 0, bytes.Length)
+                stream.Close()
+            End Using
 
         End If
     End Sub

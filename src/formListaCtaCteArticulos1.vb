@@ -38,9 +38,10 @@ Public Class formListaCtaCteArticulos1
             ' Renders the whole report to PDF in memory, whatever the viewer's zoom.
             Dim bytes As Byte() = ReportViewer1.LocalReport.Render("PDF", Nothing, mimeType, encoding, fileNameExtension, streams, warnings)
             ' FileMode.Create overwrites an existing file with that name.
-            Dim fs As New FileStream(direc.FileName, FileMode.Create)
-            fs.Write(bytes, 0, bytes.Length)
-            fs.Close()
+            Using fs As New FileStream(direc.FileName, FileMode.Create)
+                fs.Write(bytes, 0, bytes.Length)
+                fs.Close()
+            End Using
         End If
     End Sub
 

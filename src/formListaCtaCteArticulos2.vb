@@ -33,9 +33,10 @@ Public Class formListaCtaCteArticulos2
             ' Renders the viewer's own report, so the PDF holds the rows shown on screen.
             bytes = Me.ReportViewer1.LocalReport.Render("PDF", Nothing, mimetype, encoding, filenameextension, streams, warnings)
             ' Create overwrites an existing file.
-            Dim fs As New IO.FileStream(oDialog.FileName, IO.FileMode.Create)
-            fs.Write(bytes, 0, bytes.Length)
-            fs.Close()
+            Using fs As New IO.FileStream(oDialog.FileName, IO.FileMode.Create)
+                fs.Write(bytes, 0, bytes.Length)
+                fs.Close()
+            End Using
         End If
     End Sub
 

@@ -47,9 +47,10 @@ Public Class formListaProveedores
             ' Nothing as device info means default PDF settings.
             Dim bytes As Byte() = Me.ReportViewer1.LocalReport.Render("PDF", Nothing, mimetype, encoding, filenameExtension, streams, warnings)
             ' FileMode.Create overwrites an existing file of that name.
-            Dim fs As New FileStream(guardar.FileName, FileMode.Create)
-            fs.Write(bytes, 0, bytes.Length)
-            fs.Close()
+            Using fs As New FileStream(guardar.FileName, FileMode.Create)
+                fs.Write(bytes, 0, bytes.Length)
+                fs.Close()
+            End Using
         End If
     End Sub
 

@@ -38,9 +38,10 @@ Public Class formListaRemitos
 
             bytes = ReportViewer1.LocalReport.Render("PDF", Nothing, encoding, mimeType, extension, streamids, warnings)
             ' FileMode.Create overwrites any existing file of that name.
-            Dim fs7 As New FileStream(archivo.FileName, FileMode.Create)
-            fs7.Write(bytes, 0, bytes.Length)
-            fs7.Close()
+            Using fs7 As New FileStream(archivo.FileName, FileMode.Create)
+                fs7.Write(bytes, 0, bytes.Length)
+                fs7.Close()
+            End Using
         End If
     End Sub
 

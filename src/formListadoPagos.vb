@@ -36,11 +36,12 @@ Public Class formListadoPagos
             Dim bytes As Byte() = ReportViewer1.LocalReport.Render("PDF", Nothing, mimeType, encoding, extension, streamIds, warnings)
 
             ' FileMode.Create overwrites any existing file of the same name.
-            Dim stream As System.IO.FileStream = New FileStream(exportSFD.FileName, FileMode.Create)
+            Using stream As System.IO.FileStream = New FileStream(exportSFD.FileName, FileMode.Create)
 
-            stream.Write(bytes, 0, bytes.Length)
+                stream.Write(bytes, 0, bytes.Length)
 
-            stream.Close()
+                stream.Close()
+            End Using
 
         End If
 

@@ -39,9 +39,10 @@ Public Class formNotaCreA_1o
 
             bytes = ReportViewer1.LocalReport.Render("PDF", Nothing, encoding, mimeType, extension, streamids, warnings)
             ' An existing file with the chosen name is replaced.
-            Dim fs7 As New FileStream(archivo.FileName, FileMode.Create)
-            fs7.Write(bytes, 0, bytes.Length)
-            fs7.Close()
+            Using fs7 As New FileStream(archivo.FileName, FileMode.Create)
+                fs7.Write(bytes, 0, bytes.Length)
+                fs7.Close()
+            End Using
         End If
     End Sub
 

@@ -40,9 +40,10 @@ Public Class formNotaCreB_1o
             renderedBytes = ReportViewer1.LocalReport.Render("PDF", Nothing, extension, encoding, mimeType, streams, warnings)
 
             ' FileMode.Create replaces any existing file of that name.
-            Dim fileStream As New System.IO.FileStream(saveFileDialog1.FileName, System.IO.FileMode.Create)
-            fileStream.Write(renderedBytes, 0, renderedBytes.Length)
-            fileStream.Close()
+            Using fileStream As New System.IO.FileStream(saveFileDialog1.FileName, System.IO.FileMode.Create)
+                fileStream.Write(renderedBytes, 0, renderedBytes.Length)
+                fileStream.Close()
+            End Using
         End If
     End Sub
 

@@ -38,9 +38,10 @@ Public Class formNotaCreB_2d
             bytes = Me.ReportViewer1.LocalReport.Render("PDF", Nothing, mimeType, encoding, extension, streamids, warnings)
             ' FileMode.Create overwrites an existing file; the dialog asks before overwriting by
             ' default.
-            Dim fs As IO.FileStream = New IO.FileStream(sfd.FileName, IO.FileMode.Create)
-            fs.Write(bytes, 0, bytes.Length)
-            fs.Close()
+            Using fs As IO.FileStream = New IO.FileStream(sfd.FileName, IO.FileMode.Create)
+                fs.Write(bytes, 0, bytes.Length)
+                fs.Close()
+            End Using
         End If
     End Sub
 

@@ -37,9 +37,10 @@ Public Class formOrdenServicio
             ' Passing Nothing as device info uses the default PDF settings; the out values are not
             ' read.
             bytes = Me.ReportViewer1.LocalReport.Render("PDF", Nothing, mimeType, encoding, extension, streamids, warnings)
-            Dim fs As IO.FileStream = New IO.FileStream(sfd.FileName, IO.FileMode.Create)
-            fs.Write(bytes, 0, bytes.Length)
-            fs.Close()
+            Using fs As IO.FileStream = New IO.FileStream(sfd.FileName, IO.FileMode.Create)
+                fs.Write(bytes, 0, bytes.Length)
+                fs.Close()
+            End Using
         End If
     End Sub
 

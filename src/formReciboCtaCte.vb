@@ -38,9 +38,10 @@ Public Class formReciboCtaCte
             Dim renderedBytes As Byte()
             renderedBytes = Me.ReportViewer1.LocalReport.Render("PDF", deviceInfo, mimeType, encoding, filenameExtension, streamids, warnings)
             ' FileMode.Create overwrites an existing file with the chosen name.
-            Dim fs As New System.IO.FileStream(SaveFile.FileName, System.IO.FileMode.Create)
-            fs.Write(renderedBytes, 0, renderedBytes.Length)
-            fs.Close()
+            Using fs As New System.IO.FileStream(SaveFile.FileName, System.IO.FileMode.Create)
+                fs.Write(renderedBytes, 0, renderedBytes.Length)
+                fs.Close()
+            End Using
         End If
     End Sub
 

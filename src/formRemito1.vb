@@ -36,9 +36,10 @@ Public Class formRemito1
             ' Reached only after OK; cancelling writes nothing.
             Dim bytes As Byte() = Me.ReportViewer1.LocalReport.Render("PDF", Nothing, mimeType, encoding, extension, streamids, warnings)
             ' FileMode.Create overwrites an existing file of the same name.
-            Dim fs As New System.IO.FileStream(sfd.FileName, System.IO.FileMode.Create)
-            fs.Write(bytes, 0, bytes.Length)
-            fs.Close()
+            Using fs As New System.IO.FileStream(sfd.FileName, System.IO.FileMode.Create)
+                fs.Write(bytes, 0, bytes.Length)
+                fs.Close()
+            End Using
         End If
     End Sub
 
