@@ -32,14 +32,12 @@ Public Class formListaArticulosVendidosPorCod
         guardar.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         guardar.FilterIndex = 1
 
-        Dim fecha As Date = Date.Now.ToString()
 
         guardar.FileName = "Cuota Pdf"
 
         ' On Cancel nothing is rendered or written.
         If guardar.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-            Dim deviceInfo As String = Nothing
             Dim mimeType As String = Nothing
             Dim encoding As String = Nothing
             Dim extension As String = Nothing

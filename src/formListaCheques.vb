@@ -13,18 +13,14 @@ Public Class formListaCheques
 
 
         ' Same centring as the cash register report: top at 0, X rounded to Integer.
-        Dim CenterFormX As Integer = (Principal.Width - Width) / 2
-        Dim ubicacion As New Point(CenterFormX, 0)
-        Me.Location = ubicacion
+        Me.Location = New Point((Principal.Width - Width) / 2, 0)
     End Sub
 
     Private Sub BtnPdf_Click(sender As Object, e As EventArgs) Handles btnPdf.Click
-        Dim Fecha As Date
         Dim Guardar As SaveFileDialog = New SaveFileDialog
         Guardar.Title = "Exportar Reporte"
         Guardar.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         Guardar.FilterIndex = 1
-        Fecha = DateTime.Now.ToString
         Guardar.FileName = ("Cuota Pdf")
 
         If Guardar.ShowDialog = DialogResult.OK Then

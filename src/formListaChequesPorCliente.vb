@@ -25,14 +25,11 @@ Public Class formListaChequesPorCliente
     End Sub
 
     Private Sub BtnPdf_Click(sender As Object, e As EventArgs) Handles btnPdf.Click
-        Dim Save As Date
-
         Dim save_file As New SaveFileDialog
         save_file.Title = "Exportar Reporte"
         save_file.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         save_file.FilterIndex = 1
 
-        Save = DateTime.Now.ToString()
         save_file.FileName = "Cuota Pdf"
         If save_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
 

@@ -27,7 +27,6 @@ Public Class formListaCtaCteArticulos1
         direc.Title = "Exportar Reporte"
         direc.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         direc.FilterIndex = 1
-        Dim fecha As Date = Date.Now.ToString
         direc.FileName = "Cuota Pdf"
         If direc.ShowDialog() = DialogResult.OK Then
             Dim mimeType As String = Nothing

@@ -21,7 +21,6 @@ Public Class formListaCtaCteArticulos2
         oDialog.Title = "Exportar Reporte"
         oDialog.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         oDialog.FilterIndex = 1
-        Dim fecha As Date = DateTime.Now.ToString
         oDialog.FileName = "Cuota Pdf"
         If oDialog.ShowDialog = DialogResult.OK Then
             Dim mimetype As String
@@ -41,8 +40,7 @@ Public Class formListaCtaCteArticulos2
     End Sub
 
     Private Sub BtnImprimir_Click(sender As Object, e As EventArgs) Handles btnImprimir.Click
-        Dim rpt As LocalReport = ReportViewer1.LocalReport
-        Impresion.Imprimir(rpt)
+        Impresion.Imprimir(ReportViewer1.LocalReport)
     End Sub
 
 End Class

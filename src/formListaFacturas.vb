@@ -31,11 +31,9 @@ Public Class formListaFacturas
     Private Sub BtnPdf_Click(sender As Object, e As EventArgs) Handles btnPdf.Click
 
         Dim guardar As New SaveFileDialog
-        Dim fechaHoraActual As Date
         guardar.Title = "Exportar Reporte"
         guardar.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         guardar.FilterIndex = 1
-        fechaHoraActual = CDate(DateTime.Now.ToString)
         guardar.FileName = "Cuota Pdf"
 
         If guardar.ShowDialog = DialogResult.OK Then

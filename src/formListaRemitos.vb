@@ -25,7 +25,6 @@ Public Class formListaRemitos
         archivo.Title = "Exportar Reporte"
         archivo.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         archivo.FilterIndex = 1
-        Dim ahora As Date = Date.Now.ToString
         archivo.FileName = "Cuota Pdf"
 
         If archivo.ShowDialog() = Windows.Forms.DialogResult.OK Then

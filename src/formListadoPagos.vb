@@ -19,11 +19,9 @@ Public Class formListadoPagos
 
     Private Sub BtnPdf_Click(sender As Object, e As EventArgs) Handles btnPdf.Click
         Dim exportSFD As New SaveFileDialog
-        Dim fecha As Date
         exportSFD.Title = "Exportar Reporte"
         exportSFD.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         exportSFD.FilterIndex = 1
-        fecha = CDate(Date.Now.ToString)
         exportSFD.FileName = "Cuota Pdf"
         ' Cancelling the dialog writes nothing.
         If exportSFD.ShowDialog() = DialogResult.OK Then
@@ -48,8 +46,6 @@ Public Class formListadoPagos
     End Sub
 
     Private Sub BtnImprimir_Click(sender As Object, e As EventArgs) Handles btnImprimir.Click
-        Dim reporte As Microsoft.Reporting.WinForms.LocalReport
-        reporte = ReportViewer1.LocalReport
-        Impresion.Imprimir(reporte)
+        Impresion.Imprimir(ReportViewer1.LocalReport)
     End Sub
 End Class

@@ -19,11 +19,9 @@ Public Class formListadoPagosFecha
 
     Private Sub BtnPdf_Click(sender As Object, e As EventArgs) Handles btnPdf.Click
         Dim exportSFD As New SaveFileDialog
-        Dim fecha As Date
         exportSFD.Title = "Exportar Reporte"
         exportSFD.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         exportSFD.FilterIndex = 1
-        fecha = CDate(Date.Now.ToString)
         exportSFD.FileName = "Cuota Pdf"
         ' Cancelling the dialog writes nothing.
         If exportSFD.ShowDialog() = DialogResult.OK Then
@@ -48,9 +46,7 @@ Public Class formListadoPagosFecha
     End Sub
 
     Private Sub BtnImprimir_Click(sender As Object, e As EventArgs) Handles btnImprimir.Click
-        Dim reporte As Microsoft.Reporting.WinForms.LocalReport
-        reporte = ReportViewer1.LocalReport
         ' Prints the same LocalReport the viewer shows.
-        Impresion.Imprimir(reporte)
+        Impresion.Imprimir(ReportViewer1.LocalReport)
     End Sub
 End Class

@@ -26,7 +26,6 @@ Public Class formNotaCreA_1o
         archivo.Title = "Exportar Reporte"
         archivo.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         archivo.FilterIndex = 1
-        Dim ahora As Date = Date.Now.ToString
         archivo.FileName = "Cuota Pdf"
 
         If archivo.ShowDialog() = Windows.Forms.DialogResult.OK Then

@@ -24,8 +24,6 @@ Public Class formNotaCreB_1o
         saveFileDialog1.Title = ("Exportar Reporte")
         saveFileDialog1.Filter = ("Adobe Acrobat (*.pdf)|*.pdf")
         saveFileDialog1.FilterIndex = 1
-        Dim fechaActualPdf As Date
-        fechaActualPdf = CDate(System.DateTime.Now.ToString())
         saveFileDialog1.FileName = ("Cuota Pdf")
 
         ' Cancelling writes nothing.

@@ -26,7 +26,6 @@ Public Class formNotaCreB_2d
         sfd.Title = "Exportar Reporte"
         sfd.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         sfd.FilterIndex = 1
-        Dim fecha As Date = DateTime.Now.ToString()
         sfd.FileName = "Cuota Pdf"
         If sfd.ShowDialog() = DialogResult.OK Then
             Dim bytes As Byte()

@@ -14,29 +14,25 @@ Public Class formReciboCtaCte
         ReportViewer1.RefreshReport()
         ' Centres horizontally on Principal, e.g. (1366 - 1000) / 2 = 183; the top always stays at
         ' 0.
-        Dim ancho As Integer = Math.Round((Principal.Width - Me.Width) / 2)
-        Me.Location = New Point(ancho, 0) 'posiciona el formulario
+        Me.Location = New Point(Math.Round((Principal.Width - Me.Width) / 2), 0) 'posiciona el formulario
     End Sub
 
 
     Private Sub BtnPdf_Click(sender As Object, e As EventArgs) Handles btnPdf.Click
         Dim SaveFile As New SaveFileDialog()
-        Dim cualquierDia As New DateTime()
 
         SaveFile.Title = "Exportar Reporte"
         SaveFile.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         SaveFile.FilterIndex = 1
-        cualquierDia = DateTime.Now.ToString
         SaveFile.FileName = "Cuota Pdf"
         If SaveFile.ShowDialog() = DialogResult.OK Then
-            Dim deviceInfo As String = Nothing
             Dim mimeType As String
             Dim encoding As String
             Dim filenameExtension As String
             Dim streamids As String()
             Dim warnings As Microsoft.Reporting.WinForms.Warning()
             Dim renderedBytes As Byte()
-            renderedBytes = Me.ReportViewer1.LocalReport.Render("PDF", deviceInfo, mimeType, encoding, filenameExtension, streamids, warnings)
+            renderedBytes = Me.ReportViewer1.LocalReport.Render("PDF", Nothing, mimeType, encoding, filenameExtension, streamids, warnings)
             ' FileMode.Create overwrites an existing file with the chosen name.
             Using fs As New System.IO.FileStream(SaveFile.FileName, System.IO.FileMode.Create)
                 fs.Write(renderedBytes, 0, renderedBytes.Length)

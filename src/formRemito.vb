@@ -19,15 +19,12 @@ Public Class formRemito
     End Sub
 
     Private Sub BtnPdf_Click(sender As Object, e As EventArgs) Handles btnPdf.Click
-        Dim fecha1 As Date
         Dim sfd As New SaveFileDialog
         sfd.Title = "Exportar Reporte"
         sfd.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         sfd.FilterIndex = 1
-        fecha1 = Date.Now.ToString
         sfd.FileName = "Cuota Pdf"
-        Dim result As DialogResult = sfd.ShowDialog()
-        If (result = Windows.Forms.DialogResult.OK) Then
+        If (sfd.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             Dim mimeType As String = Nothing
             Dim encoding As String = Nothing
             Dim extension As String = Nothing
